@@ -1,4 +1,4 @@
-<%@ Page Theme="bank_theme1" Language="VB" AutoEventWireup="false" CodeFile="x_TransactionOtherDetails.aspx.vb" Inherits="RetailBanking_x_TransactionOtherDetails" %>
+<%@ Page Theme="bank_theme1" Language="VB" AutoEventWireup="false" CodeBehind="x_TransactionOtherDetails.aspx.vb" Inherits="RetailBanking_x_TransactionOtherDetails" %>
 
 <!DOCTYPE html PUBLIC "-//W3C//DTD XHTML 1.0 Transitional//EN" "http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd">
 <html xmlns="http://www.w3.org/1999/xhtml">
