@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 dotnet build src/App.vbproj
 run=/tmp/retailbanking-site
 mkdir -p $run
-pkill -f "fastcgi-mono-server4 /applications=/:$PWD/src" || true
+pkill -f fastcgi-mono-server4 || true
 [ -f $run/nginx.pid ] && nginx -c $run/nginx.conf -s stop || true
 cat > $run/nginx.conf <<CONF
 pid $run/nginx.pid;
