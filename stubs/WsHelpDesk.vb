@@ -28,6 +28,13 @@ Namespace MelleLio.WsHelpDesk.Proxy
             Return ds
         End Function
 
+        ' The stand-in opens no channel to the service, so closing or aborting it has nothing to release.
+        Public Sub Close()
+        End Sub
+
+        Public Sub Abort()
+        End Sub
+
     End Class
 
 End Namespace
