@@ -25,15 +25,15 @@ Partial Public Class RetailBanking_x_TransactionOtherDetails
 
     Private Sub LoadUnderInwardClearingAmount()
         Dim ds As DataSet = Nothing
-        Dim objHelpDeskClientVar As MelleLio.WsHelpDesk.Proxy.ClientClient = Nothing
+        Dim objHelpDeskClient As MelleLio.WsHelpDesk.Proxy.ClientClient = Nothing
         Try
             uxAmountUnderInwardClearedGrid.DataSource = Nothing
             uxAmountUnderInwardClearedGrid.DataBind()
             uxAmountUnderInwardClearedErrorLabel.Visible = False
             uxAmountUnderInwardClearedErrorLabel.Text = String.Empty
-            objHelpDeskClientVar = New MelleLio.WsHelpDesk.Proxy.ClientClient()
-            ds = objHelpDeskClientVar.GetInwordClearingAmount(Request("id"), Request("OrgelementId"), 1)
-            objHelpDeskClientVar.Close()
+            objHelpDeskClient = New MelleLio.WsHelpDesk.Proxy.ClientClient()
+            ds = objHelpDeskClient.GetInwordClearingAmount(Request("id"), Request("OrgelementId"), 1)
+            objHelpDeskClient.Close()
             If ds.Tables.Count > 0 AndAlso ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
                 Me.uxAmountUnderInwardClearedGrid.DataSource = ds.Tables(0)
                 Me.uxAmountUnderInwardClearedGrid.DataBind()
@@ -42,7 +42,7 @@ Partial Public Class RetailBanking_x_TransactionOtherDetails
                 uxAmountUnderInwardClearedErrorLabel.Text = "Record Not Exists."
             End If
         Catch ex As Exception
-            If objHelpDeskClientVar IsNot Nothing Then objHelpDeskClientVar.Abort()
+            If objHelpDeskClient IsNot Nothing Then objHelpDeskClient.Abort()
             uxAmountUnderInwardClearedErrorLabel.Visible = True
             uxAmountUnderInwardClearedErrorLabel.Text = ex.Message
         End Try
