@@ -34,7 +34,7 @@ Partial Public Class RetailBanking_x_TransactionOtherDetails
             objHelpDeskClient = New MelleLio.WsHelpDesk.Proxy.ClientClient()
             ds = objHelpDeskClient.GetInwordClearingAmount(Request("id"), Request("OrgelementId"), 1)
             objHelpDeskClient.Close()
-            If ds.Tables.Count > 0 AndAlso ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
+            If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
                 Me.uxAmountUnderInwardClearedGrid.DataSource = ds.Tables(0)
                 Me.uxAmountUnderInwardClearedGrid.DataBind()
             Else
